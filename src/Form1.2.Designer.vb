@@ -1,0 +1,56 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdDefLamiLengthCorr As System.Windows.Forms.Button
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents numLamiLengthCorr As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+    Friend WithEvents cmdSupTestStepperHP As System.Windows.Forms.Button
+    Friend WithEvents cmdSupTestDC1 As System.Windows.Forms.Button
+    Friend WithEvents cmdSupTestStepperFP As System.Windows.Forms.Button
+    Friend WithEvents Panel37 As System.Windows.Forms.Panel
+    Friend WithEvents radStaSensor7 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel36 As System.Windows.Forms.Panel
+    Friend WithEvents radStaSensor6 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel35 As System.Windows.Forms.Panel
+    Friend WithEvents radStaSensor5 As System.Windows.Forms.RadioButton
+    Friend WithEvents cmdGoSensorINDEX2 As System.Windows.Forms.Button
+    Friend WithEvents Label115 As System.Windows.Forms.Label
+    Friend WithEvents Label116 As System.Windows.Forms.Label
+    Friend WithEvents txtRSensorINDEX2 As System.Windows.Forms.TextBox
+    Friend WithEvents numUrefTSensorINDEX2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cmdGoSensorINDEX As System.Windows.Forms.Button
+    Friend WithEvents Label113 As System.Windows.Forms.Label
+    Friend WithEvents Label114 As System.Windows.Forms.Label
+    Friend WithEvents txtRSensorINDEX As System.Windows.Forms.TextBox
+    Friend WithEvents numUrefTSensorINDEX As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cmdSave As System.Windows.Forms.Button
+    Friend WithEvents menuSystem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents cmdTestDCdecoiler As System.Windows.Forms.Button
+    Friend WithEvents Label117 As System.Windows.Forms.Label
+    Friend WithEvents cmdTestStepperFP As System.Windows.Forms.Button
+    Friend WithEvents cmdTestStepperHP As System.Windows.Forms.Button
+    Friend WithEvents cmdTestMagRetract As System.Windows.Forms.Button
+    Friend WithEvents cmdTestMagSeparate As System.Windows.Forms.Button
+    Friend WithEvents chkEEPROM As System.Windows.Forms.CheckBox
+    Friend WithEvents txtCtrLaminate As System.Windows.Forms.TextBox
+    Friend WithEvents Label120 As System.Windows.Forms.Label
+    Friend WithEvents txtCtrRetract As System.Windows.Forms.TextBox
+    Friend WithEvents Label119 As System.Windows.Forms.Label
+    Friend WithEvents txtCtrBSZ As System.Windows.Forms.TextBox
+    Friend WithEvents Label118 As System.Windows.Forms.Label
+    Friend WithEvents txtCtrErrRFID2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label121 As System.Windows.Forms.Label
+    Friend WithEvents txtCtrErrRFID1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label122 As System.Windows.Forms.Label
+    Friend WithEvents txtCtrTest As System.Windows.Forms.TextBox
+    Friend WithEvents Label123 As System.Windows.Forms.Label
+    Friend WithEvents txtCtrErrLaminate As System.Windows.Forms.TextBox
+    Friend WithEvents Label124 As System.Windows.Forms.Label
+    Friend WithEvents Label125 As Label
+    Friend WithEvents cmdINIT1 As System.Windows.Forms.Button
+    Friend WithEvents cmdINIT2 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox7 As GroupBox
+    Friend WithEvents numTagKennung As NumericUpDown
+End Class
