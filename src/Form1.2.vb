@@ -121,7 +121,6 @@ Partial Public Class Form1
     ' Schreibt den Wert des Felds ins Gerät; die Antwort "?" färbt das Feld rot
     Private Sub WriteValue(ByVal sCode As String, ByVal objField As Object)
         Dim sValue As String = objField.Text
-        If TypeOf objField Is NumericUpDown Then sValue = objField.Value
         If TypeOf objField Is CheckBox Or TypeOf objField Is RadioButton Then sValue = IIf(objField.Checked, "1", "0")
         If Library.SendCommand(Chr(27) & sCode & sValue & vbCr, objField) = "?" Then objField.ForeColor = Color.Red
     End Sub
