@@ -162,30 +162,30 @@ Module Parameterlist
         ' skip lamination
         sReceived = Library.SendCommand_1("" & Chr(27) & "K80" & Chr(13))
         ' Any reply other than "0", including an empty one, is logged as skip lamination.
-        If sReceived = "0" Then WriteLine("Operation mode: ........... normal") Else : WriteLine("Operation mode: ........... skip lamination")
+        If sReceived = "0" Then WriteLine("Operation mode: ........... normal") Else WriteLine("Operation mode: ........... skip lamination")
 
         ' foil index
         sReceived = Library.SendCommand_1("" & Chr(27) & "K20" & Chr(13))
         ' Only an exact "1" counts as yes. Any other reply, including an empty one, is logged as
         ' no.
-        If sReceived = "1" Then WriteLine("Foil Index: ............... yes") Else : WriteLine("Foil Index: ............... no")
+        If sReceived = "1" Then WriteLine("Foil Index: ............... yes") Else WriteLine("Foil Index: ............... no")
 
         ' loop
         sReceived = Library.SendCommand_1("" & Chr(27) & "K02" & Chr(13))
-        If sReceived = "1" Then WriteLine("Loop: ..................... yes") Else : WriteLine("Loop: ..................... no")
+        If sReceived = "1" Then WriteLine("Loop: ..................... yes") Else WriteLine("Loop: ..................... no")
 
         ' standby
         sReceived = Library.SendCommand_1("" & Chr(27) & "K40" & Chr(13))
-        If sReceived = "1" Then WriteLine("Standby: .................. yes") Else : WriteLine("Standby: .................. no")
+        If sReceived = "1" Then WriteLine("Standby: .................. yes") Else WriteLine("Standby: .................. no")
 
         '*** Setup
         ' Standby temperature
         sReceived = Library.SendCommand_1("" & Chr(27) & "w910" & Chr(13))
-        If sReceived = "1" Then WriteLine("Heating off: .............. yes") Else : WriteLine("Heating off: .............. no")
+        If sReceived = "1" Then WriteLine("Heating off: .............. yes") Else WriteLine("Heating off: .............. no")
 
         ' RFID
         sReceived = Library.SendCommand_1("" & Chr(27) & "w912" & Chr(13))
-        If sReceived = "1" Then WriteLine("RFID: ..................... yes") Else : WriteLine("RFID: ..................... no")
+        If sReceived = "1" Then WriteLine("RFID: ..................... yes") Else WriteLine("RFID: ..................... no")
 
         ' Delay retract 1
         sReceived = Library.SendCommand_1("" & Chr(27) & "w913" & Chr(13))
@@ -242,7 +242,7 @@ Module Parameterlist
         ' STandby-Temperature 130 on/off
         sReceived = Library.SendCommand_1("" & Chr(27) & "w92a" & Chr(13))
         ' The same rule applies here: only an exact "1" is logged as yes.
-        If sReceived = "1" Then WriteLine("Standby-Temperature 130°: . yes") Else : WriteLine("Standby-Temperature 130°: . no")
+        If sReceived = "1" Then WriteLine("Standby-Temperature 130°: . yes") Else WriteLine("Standby-Temperature 130°: . no")
 
     End Sub
 
@@ -282,17 +282,17 @@ Module Parameterlist
         ' Sicherungsstatus des Parameter-Modus 
         sReceived = Library.SendCommand_1("" & Chr(27) & "w952" & Chr(13))
         ' "+" means okay for Setup and Macro, but for EEPROM below "+" is logged as erased.
-        If sReceived = "+" Then WriteLine("Setup: .................... okay") Else : WriteLine("Setup: .................... not available")
+        If sReceived = "+" Then WriteLine("Setup: .................... okay") Else WriteLine("Setup: .................... not available")
 
         ' Makro-Memory
         sReceived = Library.SendCommand_1("" & Chr(27) & "w951" & Chr(13))
-        If sReceived = "+" Then WriteLine("Macro: .................... okay") Else : WriteLine("Macro: .................... not available")
+        If sReceived = "+" Then WriteLine("Macro: .................... okay") Else WriteLine("Macro: .................... not available")
 
         ' EEPROM
         sReceived = Library.SendCommand_1("" & Chr(27) & "w953" & Chr(13))
         ' Here the meaning is reversed: only "+" is logged as erased, and any other reply is
         ' logged as okay.
-        If sReceived = "+" Then WriteLine("EEPROM: ................... erased") Else : WriteLine("EEPROM: ................... okay")
+        If sReceived = "+" Then WriteLine("EEPROM: ................... erased") Else WriteLine("EEPROM: ................... okay")
 
         ' Type-Label
         sReceived = Library.SendCommand_1("" & Chr(27) & "y8a" & Chr(13))

@@ -187,6 +187,7 @@ Module Tests
         Dim sName = Device("y8b") & ".txt"
         Dim sLocal = IO.File.ReadAllText(IO.Path.Combine(sFolder, sName))
         Check({"Settings:", "Device:", "Setup:", "Sensors:", "System:", "Temperature: .............. " & Device("T")}.All(Function(s) sLocal.Contains(s)), sLocal)
+        Check(sLocal.Split(vbLf).Where(Function(l) l.StartsWith("Loop:") Or l.StartsWith("EEPROM:")).Count() = 2, "one line a value")
         Check(ServerFile("ftp://protocol-server.example/winControl/PassControl/Standard/TestProtocol/" & sName, "FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER") = sLocal, "uploaded")
         Check(Shown.Contains("Test protocol successfully created"), "message")
     End Sub
