@@ -29,10 +29,13 @@ Public Class Form5_FW
                 request_.Credentials = New System.Net.NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
                 Dim sr = New StreamReader(request_.OpenRead(URL), System.Text.Encoding.UTF7)
                 sVersionServer = sr.ReadToEnd()
+                sr.Close()
                 txtVersion.Text = sVersionServer.Replace(Chr(10), Environment.NewLine)
 
                 Dim sr2 = New StreamReader(request_.OpenRead(URL2))
                 sVersionServer = sr2.ReadToEnd()
+                sr2.Close()
+                request_.Dispose()
                 sVersionLocal = Mid$(sVersionServer, 1, 14)
                 sNewFilename = Mid$(sVersionServer, 16, 13)
 
@@ -65,10 +68,13 @@ Public Class Form5_FW
                 request_.Credentials = New System.Net.NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
                 Dim sr = New StreamReader(request_.OpenRead(URL), System.Text.Encoding.UTF7)
                 sVersionServer = sr.ReadToEnd()
+                sr.Close()
                 txtVersion.Text = sVersionServer.Replace(Chr(10), Environment.NewLine)
 
                 Dim sr2 = New StreamReader(request_.OpenRead(URL2))
                 sVersionServer = sr2.ReadToEnd()
+                sr2.Close()
+                request_.Dispose()
                 sVersionLocal = Mid$(sVersionServer, 1, 16)
                 sNewFilename = Mid$(sVersionServer, 18, 15)
 
@@ -100,10 +106,13 @@ Public Class Form5_FW
                 request_.Credentials = New System.Net.NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
                 Dim sr = New StreamReader(request_.OpenRead(URL), System.Text.Encoding.UTF7)
                 sVersionServer = sr.ReadToEnd()
+                sr.Close()
                 txtVersion.Text = sVersionServer.Replace(Chr(10), Environment.NewLine)
 
                 Dim sr2 = New StreamReader(request_.OpenRead(URL2))
                 sVersionServer = sr2.ReadToEnd()
+                sr2.Close()
+                request_.Dispose()
                 sVersionLocal = Mid$(sVersionServer, 1, 16)
                 sNewFilename = Mid$(sVersionServer, 18, 15)
 
@@ -134,10 +143,13 @@ Public Class Form5_FW
                 request_.Credentials = New System.Net.NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
                 Dim sr = New StreamReader(request_.OpenRead(URL), System.Text.Encoding.UTF7)
                 sVersionServer = sr.ReadToEnd()
+                sr.Close()
                 txtVersion.Text = sVersionServer.Replace(Chr(10), Environment.NewLine)
 
                 Dim sr2 = New StreamReader(request_.OpenRead(URL2))
                 sVersionServer = sr2.ReadToEnd()
+                sr2.Close()
+                request_.Dispose()
                 sVersionLocal = Mid$(sVersionServer, 1, 16)
                 sNewFilename = Mid$(sVersionServer, 18, 15)
 
@@ -168,10 +180,13 @@ Public Class Form5_FW
                 request_.Credentials = New System.Net.NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
                 Dim sr = New StreamReader(request_.OpenRead(URL), System.Text.Encoding.UTF7)
                 sVersionServer = sr.ReadToEnd()
+                sr.Close()
                 txtVersion.Text = sVersionServer.Replace(Chr(10), Environment.NewLine)
 
                 Dim sr2 = New StreamReader(request_.OpenRead(URL2))
                 sVersionServer = sr2.ReadToEnd()
+                sr2.Close()
+                request_.Dispose()
                 sVersionLocal = Mid$(sVersionServer, 1, 9)
                 sNewFilename = Mid$(sVersionServer, 11, 13)
 
@@ -266,8 +281,12 @@ Public Class Form5_FW
                 labInfo.Text = ""
                 Programmer(sFilepath & "\" & sNewFilename & ".hex")
             End If
-        Catch ex As Exception
+        Catch ex As WebException
             MessageBox.Show("+++ No access to server +++", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Catch ex As Exception
+            txtStatus.ForeColor = Color.Red
+            txtStatus.Text = "Programming failed: " & ex.Message
+            ProgressBar1.Visible = False
         End Try
 
         cmdJumpToBL.Enabled = True

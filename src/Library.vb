@@ -43,33 +43,28 @@ Module Library
 
             If Form1._STANDARD_VERSION = True Then
                 client.Credentials = New NetworkCredential("YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
-                sLogger = client.DownloadString("ftp://logserver.example/winControl/PassControl/Standard/LogPass.txt")
-                sLogger = sLogger + vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice + "   " + sNewLine
-                client.UploadString("ftp://logserver.example/winControl/PassControl/Standard/LogPass.txt", sLogger)
+                sLogger = vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice + "   " + sNewLine
+                client.UploadString("ftp://logserver.example/winControl/PassControl/Standard/LogPass.txt", WebRequestMethods.Ftp.AppendFile, sLogger)
 
             ElseIf Form1._LINKS_RECHTS_VERSION = True Then
                 client.Credentials = New NetworkCredential("YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
-                sLogger = client.DownloadString("ftp://logserver.example/winControl/PassControl/LinksRechts/LogPass.txt")
-                sLogger = sLogger + vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice + "   " + sNewLine
-                client.UploadString("ftp://logserver.example/winControl/PassControl/LinksRechts/LogPass.txt", sLogger)
+                sLogger = vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice + "   " + sNewLine
+                client.UploadString("ftp://logserver.example/winControl/PassControl/LinksRechts/LogPass.txt", WebRequestMethods.Ftp.AppendFile, sLogger)
 
             ElseIf Form1._ALGERIEN_VERSION = True Then
                 client.Credentials = New NetworkCredential("YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
-                sLogger = client.DownloadString("ftp://logserver.example/winControl/PassControl/Algerien/LogPass.txt")
-                sLogger = sLogger + vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice + "   " + sNewLine
-                client.UploadString("ftp://logserver.example/winControl/PassControl/Algerien/LogPass.txt", sLogger)
+                sLogger = vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice + "   " + sNewLine
+                client.UploadString("ftp://logserver.example/winControl/PassControl/Algerien/LogPass.txt", WebRequestMethods.Ftp.AppendFile, sLogger)
 
             ElseIf Form1._SPANIEN_VERSION = True Then
                 client.Credentials = New NetworkCredential("YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
-                sLogger = client.DownloadString("ftp://logserver.example/winControl/PassControl/Spanien/LogPass.txt")
-                sLogger = sLogger + vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice + "   " + sNewLine
-                client.UploadString("ftp://logserver.example/winControl/PassControl/Spanien/LogPass.txt", sLogger)
+                sLogger = vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice + "   " + sNewLine
+                client.UploadString("ftp://logserver.example/winControl/PassControl/Spanien/LogPass.txt", WebRequestMethods.Ftp.AppendFile, sLogger)
 
             ElseIf Form1._CALBEVEX_VERSION = True Then
                 client.Credentials = New NetworkCredential("YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
-                sLogger = client.DownloadString("ftp://logserver.example/winControl/PassControl/Calbevex/LogPass.txt")
-                sLogger = sLogger + vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice + "   " + sNewLine
-                client.UploadString("ftp://logserver.example/winControl/PassControl/Calbevex/LogPass.txt", sLogger)
+                sLogger = vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice + "   " + sNewLine
+                client.UploadString("ftp://logserver.example/winControl/PassControl/Calbevex/LogPass.txt", WebRequestMethods.Ftp.AppendFile, sLogger)
 
             Else
                 MessageBox.Show("+++ invalid Device +++", "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -91,33 +86,28 @@ Module Library
 
             If Form1._STANDARD_VERSION = True Then
                 client.Credentials = New NetworkCredential("YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
-                sLogger = client.DownloadString("ftp://logserver.example/winControl/PassControl/Standard/LogPass.txt")
-                sLogger = sLogger + vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice_old + "   " + sNewLine
-                client.UploadString("ftp://logserver.example/winControl/PassControl/Standard/LogPass.txt", sLogger)
+                sLogger = vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice_old + "   " + sNewLine
+                client.UploadString("ftp://logserver.example/winControl/PassControl/Standard/LogPass.txt", WebRequestMethods.Ftp.AppendFile, sLogger)
 
             ElseIf Form1._LINKS_RECHTS_VERSION = True Then
                 client.Credentials = New NetworkCredential("YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
-                sLogger = client.DownloadString("ftp://logserver.example/winControl/PassControl/LinksRechts/LogPass.txt")
-                sLogger = sLogger + vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice_old + "   " + sNewLine
-                client.UploadString("ftp://logserver.example/winControl/PassControl/LinksRechts/LogPass.txt", sLogger)
+                sLogger = vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice_old + "   " + sNewLine
+                client.UploadString("ftp://logserver.example/winControl/PassControl/LinksRechts/LogPass.txt", WebRequestMethods.Ftp.AppendFile, sLogger)
 
             ElseIf Form1._ALGERIEN_VERSION = True Then
                 client.Credentials = New NetworkCredential("YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
-                sLogger = client.DownloadString("ftp://logserver.example/winControl/PassControl/Algerien/LogPass.txt")
-                sLogger = sLogger + vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice_old + "   " + sNewLine
-                client.UploadString("ftp://logserver.example/winControl/PassControl/Algerien/LogPass.txt", sLogger)
+                sLogger = vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice_old + "   " + sNewLine
+                client.UploadString("ftp://logserver.example/winControl/PassControl/Algerien/LogPass.txt", WebRequestMethods.Ftp.AppendFile, sLogger)
 
             ElseIf Form1._SPANIEN_VERSION = True Then
                 client.Credentials = New NetworkCredential("YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
-                sLogger = client.DownloadString("ftp://logserver.example/winControl/PassControl/Spanien/LogPass.txt")
-                sLogger = sLogger + vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice_old + "   " + sNewLine
-                client.UploadString("ftp://logserver.example/winControl/PassControl/Spanien/LogPass.txt", sLogger)
+                sLogger = vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice_old + "   " + sNewLine
+                client.UploadString("ftp://logserver.example/winControl/PassControl/Spanien/LogPass.txt", WebRequestMethods.Ftp.AppendFile, sLogger)
 
             ElseIf Form1._CALBEVEX_VERSION = True Then
                 client.Credentials = New NetworkCredential("YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
-                sLogger = client.DownloadString("ftp://logserver.example/winControl/PassControl/Calbevex/LogPass.txt")
-                sLogger = sLogger + vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice_old + "   " + sNewLine
-                client.UploadString("ftp://logserver.example/winControl/PassControl/Calbevex/LogPass.txt", sLogger)
+                sLogger = vbCrLf + Now.ToString("dd-MM-yyyy HH:mm") + "   " + sTypeDevice_old + "   " + sNewLine
+                client.UploadString("ftp://logserver.example/winControl/PassControl/Calbevex/LogPass.txt", WebRequestMethods.Ftp.AppendFile, sLogger)
 
             Else
                 MessageBox.Show("+++ invalid Device +++", "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -131,7 +121,7 @@ Module Library
 
     Public Sub Ping_with_Restart()
         Try
-            My.Computer.Network.Ping("www.logserver.example")
+            If Not My.Computer.Network.Ping("www.logserver.example") Then Throw New NetworkInformation.PingException("no reply")
         Catch ex As Exception
             MessageBox.Show("+++ No access to server +++", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Application.Restart()
