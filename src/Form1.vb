@@ -268,7 +268,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub cmdReset_Click(sender As Object, e As EventArgs) Handles cmdReset.Click
-        Library.SendCommand_1(Chr(27) & "!r" & vbCr)
+        Library.SendCommand(Chr(27) & "!r" & vbCr)
         cmdRefresh_Click(sender, e)
     End Sub
 
@@ -284,14 +284,14 @@ Partial Public Class Form1
     Private Sub cmdINIT12_Click(sender As Object, e As EventArgs) Handles cmdINIT1.Click, cmdINIT2.Click
         Dim iFirst As Integer = IIf(sender Is cmdINIT1, 1, 5)
         For i = iFirst To iFirst + 3
-            Library.SendCommand_1(Chr(27) & "w96" & i & "0" & vbCr)
+            Library.SendCommand(Chr(27) & "w96" & i & "0" & vbCr)
         Next
         cmdRefresh_Click(sender, e)
         Library.UploadLineToLogfile("Counter " & iFirst & "-" & (iFirst + 3) & " reset")
     End Sub
 
     Private Sub cmdWalzeClose_Click(sender As Object, e As EventArgs) Handles cmdWalzeClose.Click
-        labMessage.Text = "Close roller: " & Library.SendCommand_1(Chr(27) & "WZ" & vbCr)
+        labMessage.Text = "Close roller: " & Library.SendCommand(Chr(27) & "WZ" & vbCr)
     End Sub
 
     Private Sub FirmwareUpdateToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FirmwareUpdateToolStripMenuItem.Click

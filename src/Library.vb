@@ -5,14 +5,14 @@ Imports System.Net
 
 Module Library
 
-    Public Function SendCommand_1(ByVal Command As String) As String
+    Public Function SendCommand(ByVal Command As String) As String
         Form1.SerialPort1.DiscardInBuffer()
         Form1.SerialPort1.Write(Command)
         Try
-            SendCommand_1 = Form1.SerialPort1.ReadTo(vbCr)
+            SendCommand = Form1.SerialPort1.ReadTo(vbCr)
             Thread.Sleep(5)
         Catch ex As Exception
-            SendCommand_1 = "?"
+            SendCommand = "?"
         End Try
     End Function
 
@@ -35,7 +35,7 @@ Module Library
         Dim sLogger As String
         Dim client As New WebClient
         Dim sTypeDevice As String
-        sTypeDevice = SendCommand_1(Chr(27) + "y8b" + vbCr)
+        sTypeDevice = SendCommand(Chr(27) + "y8b" + vbCr)
 
         Try
             My.Computer.Network.Ping("www.logserver.example")
@@ -80,7 +80,7 @@ Module Library
         Dim sLogger As String
         Dim client As New WebClient
         Dim sTypeDevice As String
-        sTypeDevice = SendCommand_1(Chr(27) + "y8b" + vbCr)
+        sTypeDevice = SendCommand(Chr(27) + "y8b" + vbCr)
 
         Try
 

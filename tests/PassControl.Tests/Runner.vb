@@ -61,7 +61,7 @@ Module Runner
 
     ' Fragt das Geräte-Stand-in direkt
     Function Device(ByVal sCode As String) As String
-        Return Library.SendCommand_1(ESC & sCode & vbCr)
+        Return Library.SendCommand(ESC & sCode & vbCr)
     End Function
 
     ' Klickt einen Menüpunkt und dann einen Knopf des gezeigten Panels, wie ein Benutzer
