@@ -31,8 +31,8 @@ Module Parameterlist
         ' The device's reply becomes the file name both locally and on the server. Two runs that
         ' get the same reply therefore overwrite the same protocol. For example, folder C:\Proto
         ' and reply X1 give C:\Proto\X1.txt.
-        sFilename = Library.SendCommand("" & Chr(27) & "y8b" & Chr(13))
-        sFirmware = Library.SendCommand("" & Chr(27) & "!v" & Chr(13))
+        sFilename = Library.SendCommand(Chr(27) & "y8b" & vbCr)
+        sFirmware = Library.SendCommand(Chr(27) & "!v" & vbCr)
 
         ' The heading falls back to the unknown text when no model flag is set. The first true
         ' flag wins, in the same order as the upload branches below.
@@ -124,31 +124,31 @@ Module Parameterlist
         WriteLine("--------")
         
         ' Temperature
-        sReceived = Library.SendCommand("" & Chr(27) & "T" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "T" & vbCr)
         WriteLine("Temperature: .............. " & sReceived)
 
         ' Speed Lamination/Return
-        sReceived = Library.SendCommand("" & Chr(27) & "G" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "G" & vbCr)
         WriteLine("Lamination Speed: ......... " & sReceived)
 
         ' Delay of the Heatroller
-        sReceived = Library.SendCommand("" & Chr(27) & "D" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "D" & vbCr)
         WriteLine("Delay Heatroller: ......... " & sReceived)
 
         ' Speed Transport
-        sReceived = Library.SendCommand("" & Chr(27) & "H" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "H" & vbCr)
         WriteLine("Transport Speed: .......... " & sReceived)
 
         ' Length of the cold lamination
-        sReceived = Library.SendCommand("" & Chr(27) & "L" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "L" & vbCr)
         WriteLine("Lamination Length: ........ " & sReceived)
 
         ' Foil further move
-        sReceived = Library.SendCommand("" & Chr(27) & "N" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "N" & vbCr)
         WriteLine("Foil Further Move: ........ " & sReceived)
 
         ' Foil positioning
-        sReceived = Library.SendCommand("" & Chr(27) & "P" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "P" & vbCr)
         WriteLine("Foil Position: ............ " & sReceived)
     End Sub
 
@@ -160,39 +160,39 @@ Module Parameterlist
         WriteLine("------")
 
         ' skip lamination
-        sReceived = Library.SendCommand("" & Chr(27) & "K80" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "K80" & vbCr)
         ' Any reply other than "0", including an empty one, is logged as skip lamination.
         If sReceived = "0" Then WriteLine("Operation mode: ........... normal") Else WriteLine("Operation mode: ........... skip lamination")
 
         ' foil index
-        sReceived = Library.SendCommand("" & Chr(27) & "K20" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "K20" & vbCr)
         ' Only an exact "1" counts as yes. Any other reply, including an empty one, is logged as
         ' no.
         If sReceived = "1" Then WriteLine("Foil Index: ............... yes") Else WriteLine("Foil Index: ............... no")
 
         ' loop
-        sReceived = Library.SendCommand("" & Chr(27) & "K02" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "K02" & vbCr)
         If sReceived = "1" Then WriteLine("Loop: ..................... yes") Else WriteLine("Loop: ..................... no")
 
         ' standby
-        sReceived = Library.SendCommand("" & Chr(27) & "K40" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "K40" & vbCr)
         If sReceived = "1" Then WriteLine("Standby: .................. yes") Else WriteLine("Standby: .................. no")
 
         '*** Setup
         ' Standby temperature
-        sReceived = Library.SendCommand("" & Chr(27) & "w910" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w910" & vbCr)
         If sReceived = "1" Then WriteLine("Heating off: .............. yes") Else WriteLine("Heating off: .............. no")
 
         ' RFID
-        sReceived = Library.SendCommand("" & Chr(27) & "w912" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w912" & vbCr)
         If sReceived = "1" Then WriteLine("RFID: ..................... yes") Else WriteLine("RFID: ..................... no")
 
         ' Delay retract 1
-        sReceived = Library.SendCommand("" & Chr(27) & "w913" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w913" & vbCr)
         WriteLine("Delay 1 retract: .......... " & sReceived)
 
         ' Delay retract 2
-        sReceived = Library.SendCommand("" & Chr(27) & "w914" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w914" & vbCr)
         WriteLine("Delay 2 retract: .......... " & sReceived)
     End Sub
 
@@ -204,43 +204,43 @@ Module Parameterlist
         WriteLine("-----")
 
         ' Transport position (TR1) 
-        sReceived = Library.SendCommand("" & Chr(27) & "w921" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w921" & vbCr)
         WriteLine("Pass position: ............ " & sReceived)
 
         ' Lamination length correction 
-        sReceived = Library.SendCommand("" & Chr(27) & "w922" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w922" & vbCr)
         WriteLine("Lami length correction: ... " & sReceived)
 
         ' Satzlage
-        sReceived = Library.SendCommand("" & Chr(27) & "w923" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w923" & vbCr)
         WriteLine("Separate postion: ......... " & sReceived)
 
         ' Heating circle
-        sReceived = Library.SendCommand("" & Chr(27) & "w924" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w924" & vbCr)
         WriteLine("Heating cycle: ............ " & sReceived)
 
         ' Heating offset
-        sReceived = Library.SendCommand("" & Chr(27) & "w925" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w925" & vbCr)
         WriteLine("Heating offset: ........... " & sReceived)
 
         ' U(Ref) Stepper FP
-        sReceived = Library.SendCommand("" & Chr(27) & "w926" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w926" & vbCr)
         WriteLine("U(Ref) Stepper FP: ........ " & sReceived)
 
         ' U(Ref) Stepper HP
-        sReceived = Library.SendCommand("" & Chr(27) & "w927" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w927" & vbCr)
         WriteLine("U(Ref) Stepper HP: ........ " & sReceived)
 
         ' U(Ref) DC-Motor FWD
-        sReceived = Library.SendCommand("" & Chr(27) & "w928" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w928" & vbCr)
         WriteLine("U(Ref) DC-forward: ........ " & sReceived)
 
         ' U(Ref) DC-Motor REV
-        sReceived = Library.SendCommand("" & Chr(27) & "w929" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w929" & vbCr)
         WriteLine("U(Ref) DC-backward: ....... " & sReceived)
 
         ' STandby-Temperature 130 on/off
-        sReceived = Library.SendCommand("" & Chr(27) & "w92a" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w92a" & vbCr)
         ' The same rule applies here: only an exact "1" is logged as yes.
         If sReceived = "1" Then WriteLine("Standby-Temperature 130°: . yes") Else WriteLine("Standby-Temperature 130°: . no")
 
@@ -254,19 +254,19 @@ Module Parameterlist
         WriteLine("-------")
 
         ' limit switch LS1
-        sReceived = Library.SendCommand("" & Chr(27) & "w931" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w931" & vbCr)
         WriteLine("Sensor LS1: ............... " & sReceived)
 
         ' limit switch LS2
-        sReceived = Library.SendCommand("" & Chr(27) & "w932" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w932" & vbCr)
         WriteLine("Sensor LS2: ............... " & sReceived)
 
         ' sensor INDEX
-        sReceived = Library.SendCommand("" & Chr(27) & "w933" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w933" & vbCr)
         WriteLine("Sensor INDEX: ............. " & sReceived)
 
         ' sensor INDEX2
-        sReceived = Library.SendCommand("" & Chr(27) & "w934" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w934" & vbCr)
         WriteLine("Sensor INDEX2: ............ " & sReceived)
 
     End Sub
@@ -280,58 +280,58 @@ Module Parameterlist
         WriteLine("------")
 
         ' Sicherungsstatus des Parameter-Modus 
-        sReceived = Library.SendCommand("" & Chr(27) & "w952" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w952" & vbCr)
         ' "+" means okay for Setup and Macro, but for EEPROM below "+" is logged as erased.
         If sReceived = "+" Then WriteLine("Setup: .................... okay") Else WriteLine("Setup: .................... not available")
 
         ' Makro-Memory
-        sReceived = Library.SendCommand("" & Chr(27) & "w951" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w951" & vbCr)
         If sReceived = "+" Then WriteLine("Macro: .................... okay") Else WriteLine("Macro: .................... not available")
 
         ' EEPROM
-        sReceived = Library.SendCommand("" & Chr(27) & "w953" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w953" & vbCr)
         ' Here the meaning is reversed: only "+" is logged as erased, and any other reply is
         ' logged as okay.
         If sReceived = "+" Then WriteLine("EEPROM: ................... erased") Else WriteLine("EEPROM: ................... okay")
 
         ' Type-Label
-        sReceived = Library.SendCommand("" & Chr(27) & "y8a" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "y8a" & vbCr)
         WriteLine("Nameplate board: .......... " & sReceived)
 
         ' Serial number
-        sReceived = Library.SendCommand("" & Chr(27) & "y8b" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "y8b" & vbCr)
         WriteLine("Nameplate device: ......... " & sReceived)
 
         ' Meter 1-4
-        c1 = Library.SendCommand("" & Chr(27) & "w961" & Chr(13))
-        c2 = Library.SendCommand("" & Chr(27) & "w962" & Chr(13))
-        c3 = Library.SendCommand("" & Chr(27) & "w963" & Chr(13))
-        c4 = Library.SendCommand("" & Chr(27) & "w964" & Chr(13))
+        c1 = Library.SendCommand(Chr(27) & "w961" & vbCr)
+        c2 = Library.SendCommand(Chr(27) & "w962" & vbCr)
+        c3 = Library.SendCommand(Chr(27) & "w963" & vbCr)
+        c4 = Library.SendCommand(Chr(27) & "w964" & vbCr)
         WriteLine("Counter 1-4: .............. " & c1 & " " & c2 & " " & c3 & " " & c4)
 
         ' Meter 5-8
-        c1 = Library.SendCommand("" & Chr(27) & "w965" & Chr(13))
-        c2 = Library.SendCommand("" & Chr(27) & "w966" & Chr(13))
-        c3 = Library.SendCommand("" & Chr(27) & "w967" & Chr(13))
-        c4 = Library.SendCommand("" & Chr(27) & "w968" & Chr(13))
+        c1 = Library.SendCommand(Chr(27) & "w965" & vbCr)
+        c2 = Library.SendCommand(Chr(27) & "w966" & vbCr)
+        c3 = Library.SendCommand(Chr(27) & "w967" & vbCr)
+        c4 = Library.SendCommand(Chr(27) & "w968" & vbCr)
         WriteLine("Counter 5-8: .............. " & c1 & " " & c2 & " " & c3 & " " & c4)
 
         ' RDK1 module 
-        sReceived = Library.SendCommand("" & Chr(27) & "w959" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w959" & vbCr)
         ' Only "1" and "0" produce a line. Any other reply leaves the RDK1 module line out of the
         ' protocol entirely.
         If sReceived = "1" Then WriteLine("RDK1 module: .............. on") Else If sReceived = "0" Then WriteLine("RDK1 module: .............. off")
 
         ' RDK1 address 
-        sReceived = Library.SendCommand("" & Chr(27) & "w956" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w956" & vbCr)
         WriteLine("RDK1 address: ............. " & sReceived)
 
         ' Tag identification
-        sReceived = Library.SendCommand("" & Chr(27) & "w957" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w957" & vbCr)
         WriteLine("Tag identification: ....... " & sReceived)
 
         ' Tag fault tolerance 
-        sReceived = Library.SendCommand("" & Chr(27) & "w958" & Chr(13))
+        sReceived = Library.SendCommand(Chr(27) & "w958" & vbCr)
         WriteLine("Tag fault tolerance: ...... " & sReceived)
 
     End Sub
