@@ -25,17 +25,17 @@ Public Class Form5_FW
             Dim URL2 As String = "ftp://ftp.firmware.example/winControl/PassControl/Standard/VersionNew.txt"
 
             Try
-                Dim request_ As WebClient = New WebClient
-                request_.Credentials = New System.Net.NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
-                Dim sr = New StreamReader(request_.OpenRead(URL), System.Text.Encoding.UTF7)
+                Dim client As WebClient = New WebClient
+                client.Credentials = New System.Net.NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
+                Dim sr = New StreamReader(client.OpenRead(URL), System.Text.Encoding.UTF7)
                 sVersionServer = sr.ReadToEnd()
                 sr.Close()
                 txtVersion.Text = sVersionServer.Replace(Chr(10), Environment.NewLine)
 
-                Dim sr2 = New StreamReader(request_.OpenRead(URL2))
+                Dim sr2 = New StreamReader(client.OpenRead(URL2))
                 sVersionServer = sr2.ReadToEnd()
                 sr2.Close()
-                request_.Dispose()
+                client.Dispose()
                 sVersionLocal = Mid$(sVersionServer, 1, 14)
                 sNewFilename = Mid$(sVersionServer, 16, 13)
 
@@ -64,17 +64,17 @@ Public Class Form5_FW
             Dim URL2 As String = "ftp://ftp.firmware.example/winControl/PassControl/LinksRechts/VersionNew.txt"
 
             Try
-                Dim request_ As WebClient = New WebClient
-                request_.Credentials = New System.Net.NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
-                Dim sr = New StreamReader(request_.OpenRead(URL), System.Text.Encoding.UTF7)
+                Dim client As WebClient = New WebClient
+                client.Credentials = New System.Net.NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
+                Dim sr = New StreamReader(client.OpenRead(URL), System.Text.Encoding.UTF7)
                 sVersionServer = sr.ReadToEnd()
                 sr.Close()
                 txtVersion.Text = sVersionServer.Replace(Chr(10), Environment.NewLine)
 
-                Dim sr2 = New StreamReader(request_.OpenRead(URL2))
+                Dim sr2 = New StreamReader(client.OpenRead(URL2))
                 sVersionServer = sr2.ReadToEnd()
                 sr2.Close()
-                request_.Dispose()
+                client.Dispose()
                 sVersionLocal = Mid$(sVersionServer, 1, 16)
                 sNewFilename = Mid$(sVersionServer, 18, 15)
 
@@ -102,17 +102,17 @@ Public Class Form5_FW
             Dim URL2 As String = "ftp://ftp.firmware.example/winControl/PassControl/Algerien/VersionNew.txt"
 
             Try
-                Dim request_ As WebClient = New WebClient
-                request_.Credentials = New System.Net.NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
-                Dim sr = New StreamReader(request_.OpenRead(URL), System.Text.Encoding.UTF7)
+                Dim client As WebClient = New WebClient
+                client.Credentials = New System.Net.NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
+                Dim sr = New StreamReader(client.OpenRead(URL), System.Text.Encoding.UTF7)
                 sVersionServer = sr.ReadToEnd()
                 sr.Close()
                 txtVersion.Text = sVersionServer.Replace(Chr(10), Environment.NewLine)
 
-                Dim sr2 = New StreamReader(request_.OpenRead(URL2))
+                Dim sr2 = New StreamReader(client.OpenRead(URL2))
                 sVersionServer = sr2.ReadToEnd()
                 sr2.Close()
-                request_.Dispose()
+                client.Dispose()
                 sVersionLocal = Mid$(sVersionServer, 1, 16)
                 sNewFilename = Mid$(sVersionServer, 18, 15)
 
@@ -139,17 +139,17 @@ Public Class Form5_FW
             Dim URL2 As String = "ftp://ftp.firmware.example/winControl/PassControl/Spanien/VersionNew.txt"
 
             Try
-                Dim request_ As WebClient = New WebClient
-                request_.Credentials = New System.Net.NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
-                Dim sr = New StreamReader(request_.OpenRead(URL), System.Text.Encoding.UTF7)
+                Dim client As WebClient = New WebClient
+                client.Credentials = New System.Net.NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
+                Dim sr = New StreamReader(client.OpenRead(URL), System.Text.Encoding.UTF7)
                 sVersionServer = sr.ReadToEnd()
                 sr.Close()
                 txtVersion.Text = sVersionServer.Replace(Chr(10), Environment.NewLine)
 
-                Dim sr2 = New StreamReader(request_.OpenRead(URL2))
+                Dim sr2 = New StreamReader(client.OpenRead(URL2))
                 sVersionServer = sr2.ReadToEnd()
                 sr2.Close()
-                request_.Dispose()
+                client.Dispose()
                 sVersionLocal = Mid$(sVersionServer, 1, 16)
                 sNewFilename = Mid$(sVersionServer, 18, 15)
 
@@ -176,17 +176,17 @@ Public Class Form5_FW
             Dim URL2 As String = "ftp://ftp.firmware.example/winControl/PassControl/Calbevex/VersionNew.txt"
 
             Try
-                Dim request_ As WebClient = New WebClient
-                request_.Credentials = New System.Net.NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
-                Dim sr = New StreamReader(request_.OpenRead(URL), System.Text.Encoding.UTF7)
+                Dim client As WebClient = New WebClient
+                client.Credentials = New System.Net.NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
+                Dim sr = New StreamReader(client.OpenRead(URL), System.Text.Encoding.UTF7)
                 sVersionServer = sr.ReadToEnd()
                 sr.Close()
                 txtVersion.Text = sVersionServer.Replace(Chr(10), Environment.NewLine)
 
-                Dim sr2 = New StreamReader(request_.OpenRead(URL2))
+                Dim sr2 = New StreamReader(client.OpenRead(URL2))
                 sVersionServer = sr2.ReadToEnd()
                 sr2.Close()
-                request_.Dispose()
+                client.Dispose()
                 sVersionLocal = Mid$(sVersionServer, 1, 9)
                 sNewFilename = Mid$(sVersionServer, 11, 13)
 
