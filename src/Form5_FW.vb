@@ -30,7 +30,7 @@ Public Class Form5_FW
                 Dim sr = New StreamReader(client.OpenRead(URL), System.Text.Encoding.UTF7)
                 sVersionServer = sr.ReadToEnd()
                 sr.Close()
-                txtVersion.Text = sVersionServer.Replace(Chr(10), Environment.NewLine)
+                txtVersion.Text = sVersionServer.Replace(vbLf, Environment.NewLine)
 
                 Dim sr2 = New StreamReader(client.OpenRead(URL2))
                 sVersionServer = sr2.ReadToEnd()
@@ -69,7 +69,7 @@ Public Class Form5_FW
                 Dim sr = New StreamReader(client.OpenRead(URL), System.Text.Encoding.UTF7)
                 sVersionServer = sr.ReadToEnd()
                 sr.Close()
-                txtVersion.Text = sVersionServer.Replace(Chr(10), Environment.NewLine)
+                txtVersion.Text = sVersionServer.Replace(vbLf, Environment.NewLine)
 
                 Dim sr2 = New StreamReader(client.OpenRead(URL2))
                 sVersionServer = sr2.ReadToEnd()
@@ -107,7 +107,7 @@ Public Class Form5_FW
                 Dim sr = New StreamReader(client.OpenRead(URL), System.Text.Encoding.UTF7)
                 sVersionServer = sr.ReadToEnd()
                 sr.Close()
-                txtVersion.Text = sVersionServer.Replace(Chr(10), Environment.NewLine)
+                txtVersion.Text = sVersionServer.Replace(vbLf, Environment.NewLine)
 
                 Dim sr2 = New StreamReader(client.OpenRead(URL2))
                 sVersionServer = sr2.ReadToEnd()
@@ -144,7 +144,7 @@ Public Class Form5_FW
                 Dim sr = New StreamReader(client.OpenRead(URL), System.Text.Encoding.UTF7)
                 sVersionServer = sr.ReadToEnd()
                 sr.Close()
-                txtVersion.Text = sVersionServer.Replace(Chr(10), Environment.NewLine)
+                txtVersion.Text = sVersionServer.Replace(vbLf, Environment.NewLine)
 
                 Dim sr2 = New StreamReader(client.OpenRead(URL2))
                 sVersionServer = sr2.ReadToEnd()
@@ -181,7 +181,7 @@ Public Class Form5_FW
                 Dim sr = New StreamReader(client.OpenRead(URL), System.Text.Encoding.UTF7)
                 sVersionServer = sr.ReadToEnd()
                 sr.Close()
-                txtVersion.Text = sVersionServer.Replace(Chr(10), Environment.NewLine)
+                txtVersion.Text = sVersionServer.Replace(vbLf, Environment.NewLine)
 
                 Dim sr2 = New StreamReader(client.OpenRead(URL2))
                 sVersionServer = sr2.ReadToEnd()
