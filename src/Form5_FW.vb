@@ -373,7 +373,7 @@ Public Class Form5_FW
 
                 Case XON
                     CanSend = True
-                    SendLineToBootloader(FileBuffer(i).ToString())
+                    SendLineToBootloader(FileBuffer(i))
 
                 Case XOFF
                     CanSend = False
@@ -388,7 +388,7 @@ Public Class Form5_FW
                     Application.DoEvents()
 
                     If CanSend Then
-                        SendLineToBootloader(FileBuffer(i).ToString())
+                        SendLineToBootloader(FileBuffer(i))
                     End If
 
                 Case CS_ERROR_CHAR
@@ -431,8 +431,7 @@ Public Class Form5_FW
         Form1.SerialPort1.DiscardInBuffer()    'clear input buffer
         Form1.SerialPort1.Write(Message)
         Try
-            Dim Resp As String = Form1.SerialPort1.ReadTo(ReadToChar)
-            Return Resp
+            Return Form1.SerialPort1.ReadTo(ReadToChar)
         Catch
             Return "-"
         End Try
@@ -457,9 +456,7 @@ Public Class Form5_FW
         '##################################################################
 
         Try
-            Dim sAnswer As Byte
-            sAnswer = CByte(Form1.SerialPort1.ReadByte())
-            Return sAnswer
+            Return CByte(Form1.SerialPort1.ReadByte())
         Catch
             Return TIMEOUT_CHAR
         End Try
