@@ -54,7 +54,7 @@ Module Parameterlist
             ' run before the first WriteLine, which only appends. A failure here, such as a bad
             ' folder or a device reply that is not a valid file name, ends the run before any
             ' section is read or uploaded.
-            Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(sPath + Convert.ToString("\" & sFilename & ".txt"))
+            Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(sPath & "\" & sFilename & ".txt")
                 For Each singleLine In sLogHeading
                     writer.WriteLine(singleLine)
                 Next
@@ -112,7 +112,7 @@ Module Parameterlist
     Sub WriteLine(ByVal sNextLine As String)
         ' The file is opened in append mode and closed again for every line, so each line is on
         ' disk as soon as it is written.
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(sPath + Convert.ToString("\" & sFilename & ".txt"), True)
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(sPath & "\" & sFilename & ".txt", True)
             writer.WriteLine(sNextLine)
         End Using
     End Sub
