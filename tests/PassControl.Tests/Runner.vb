@@ -34,11 +34,6 @@ Module Runner
         Return If(iFailed = 0, 0, 1)
     End Function
 
-    ' Die Standardinstanz von Form1, wie das Programm sie verwendet
-    Function App() As Form1
-        Return PassControl.My.MyProject.Forms.m_Form1
-    End Function
-
     ' My.Settings des Programms
     Function Settings() As Global.PassControl.My.MySettings
         Return Global.PassControl.My.MySettings.Default

@@ -1,4 +1,4 @@
-' One test a job of jobs.md, through Form1 as the program starts it, against the stand-ins.
+' One test for each thing a user does, through Form1 as the program starts it, against the stand-ins.
 Module Tests
 
     Public Sub Start_ShowsDefaultsAndPreselectsSavedPortAndRate()
